@@ -174,7 +174,7 @@ Public Class ftTeachMain
         Return ft.MotCntl(0).actPos.ToString("   000") + _
             ft.MotCntl(1).actPos.ToString("   000") + _
             ft.MotCntl(2).actPos.ToString("   000") + _
-            ft.MotCntl(3).actPos.ToString("   000")
+            MoveWerte(3).ToString("   000")
     End Function
 
     Private Sub ScriptToMove()
@@ -220,6 +220,7 @@ Public Class ftTeachMain
             writer.WriteLine(lstScript.SelectedItem)
         Next
         writer.Close()
+        ScriptName = FileName
         'Aktualisieren Form und schalten SpeicherNot aus
         Me.Text = Application.ProductName + " - " + FileName.Substring(FileName.LastIndexOf("\") + 1)
         IsDirty = False
