@@ -43,9 +43,7 @@ Module Helfer
 
     ''' <summary>Schließt das Fenster und verneint die Frage nach dem Speichern</summary>
     Sub Schliessen(ByVal f As ftTeachMain)
-        Using Antworten(Sub(d) d.DialogResult = DialogResult.No)
-            f.Close()
-        End Using
+        Mit(AddressOf f.Close, Sub(d) d.DialogResult = DialogResult.No)
     End Sub
 
     ''' <summary>Daten mit dem gespeicherten Magnet-Modell und dem COM-Anschluss als aktuellen Sätzen</summary>
@@ -115,6 +113,25 @@ Module Helfer
         t.Start()
         Return t
     End Function
+
+    ''' <summary>Führt aktion aus und beantwortet die Dialoge, die sie öffnet.</summary>
+    Sub Mit(ByVal aktion As Action, ByVal ParamArray antwort() As Action(Of Form))
+        Using Antworten(antwort)
+            aktion()
+        End Using
+    End Sub
+
+    ''' <summary>Datei > Öffnen mit der Scriptdatei name, nach den Antworten auf Fragen davor</summary>
+    Sub Oeffnen(ByVal f As ftTeachMain, ByVal name As String, ByVal ParamArray vorher() As Action(Of Form))
+        f.openScript.FileName = Datei(name)
+        Mit(AddressOf f.mnuOffnen.PerformClick, vorher.Concat({Ja}).ToArray)
+    End Sub
+
+    ''' <summary>Speichern oder Speichern unter.. in die Scriptdatei name</summary>
+    Sub Speichern(ByVal f As ftTeachMain, ByVal menu As ToolStripMenuItem, ByVal name As String)
+        f.saveScript.FileName = Datei(name)
+        Mit(AddressOf menu.PerformClick, Ja)
+    End Sub
 
     Sub Warten(ByVal ms As Integer)
         Dim uhr As Stopwatch = Stopwatch.StartNew

@@ -11,16 +11,10 @@ Public Class RegelTests
         f.mnuNeu.PerformClick()
         Klick(f.lblGreiferZu)
         f.cmdPosSpeichern.PerformClick()
-        f.saveScript.FileName = Datei("r.RB5")
-        Using Antworten(Ja)
-            f.mnuSpeichernU.PerformClick()
-        End Using
+        Speichern(f, f.mnuSpeichernU, "r.RB5")
         f.cmdAction.PerformClick()
         f.mnuNeu.PerformClick()
-        f.openScript.FileName = Datei("r.RB5")
-        Using Antworten(Ja)
-            f.mnuOffnen.PerformClick()
-        End Using
+        Oeffnen(f, "r.RB5")
         f.cmdRunTo.PerformClick()
         Assert.Equal(soll, Pos(f))
         Assert.Equal(64, Ft(f).Outputs And &HC0)

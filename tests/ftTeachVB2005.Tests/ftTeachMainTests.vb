@@ -182,10 +182,7 @@ Public Class ftTeachMainTests
         Dim f As ftTeachMain = Starten()
         Dim inhalt As String() = {"     1     2     3     0", "     4     5     6     1"}
         IO.File.WriteAllLines(Datei("b.RB5"), inhalt)
-        f.openScript.FileName = Datei("b.RB5")
-        Using Antworten(Ja)
-            f.mnuOffnen.PerformClick()
-        End Using
+        Oeffnen(f, "b.RB5")
         Assert.Equal(inhalt, Zeilen(f))
         Assert.EndsWith("b.RB5", f.Text)
         Schliessen(f)
@@ -195,22 +192,14 @@ Public Class ftTeachMainTests
     Public Sub Speichern_schreibtDieScriptdatei()
         Dim f As ftTeachMain = Starten()
         f.mnuNeu.PerformClick()
-        f.saveScript.FileName = Datei("c.RB5")
-        Using Antworten(Ja)
-            f.mnuSpeichern.PerformClick()
-        End Using
+        Speichern(f, f.mnuSpeichern, "c.RB5")
         Assert.Equal(Zeilen(f), IO.File.ReadAllLines(Datei("c.RB5")))
 
         f.lstScript.Items.Add("     7     0     0     0")
-        Using Antworten(Sub(d) d.DialogResult = DialogResult.Cancel)
-            f.mnuSpeichern.PerformClick()
-        End Using
+        Mit(AddressOf f.mnuSpeichern.PerformClick, Sub(d) d.DialogResult = DialogResult.Cancel)
         Assert.Equal(Zeilen(f), IO.File.ReadAllLines(Datei("c.RB5")))
 
-        f.saveScript.FileName = Datei("d.RB5")
-        Using Antworten(Ja)
-            f.mnuSpeichernU.PerformClick()
-        End Using
+        Speichern(f, f.mnuSpeichernU, "d.RB5")
         Assert.Equal(Zeilen(f), IO.File.ReadAllLines(Datei("d.RB5")))
         Assert.EndsWith("d.RB5", f.Text)
         Schliessen(f)
@@ -221,22 +210,14 @@ Public Class ftTeachMainTests
         Dim f As ftTeachMain = Bereit()
         IO.File.WriteAllLines(Datei("e.RB5"), {"     1     0     0     0"})
         IO.File.WriteAllLines(Datei("f.RB5"), {"     2     0     0     0"})
-        f.openScript.FileName = Datei("e.RB5")
-        Using Antworten(Ja)
-            f.mnuOffnen.PerformClick()
-        End Using
+        Oeffnen(f, "e.RB5")
         f.cmdPosAnfugen.PerformClick()
-        f.openScript.FileName = Datei("f.RB5")
-        Using Antworten(Ja, Ja)
-            f.mnuOffnen.PerformClick()
-        End Using
+        Oeffnen(f, "f.RB5", Ja)
         Assert.Equal(2, IO.File.ReadAllLines(Datei("e.RB5")).Length)
         Assert.EndsWith("f.RB5", f.Text)
 
         f.cmdPosAnfugen.PerformClick()
-        Using Antworten(Ja)
-            f.Close()
-        End Using
+        Mit(AddressOf f.Close, Ja)
         Assert.Equal(2, IO.File.ReadAllLines(Datei("f.RB5")).Length)
     End Sub
 
