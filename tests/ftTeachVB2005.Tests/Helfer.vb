@@ -68,7 +68,7 @@ Module Helfer
     ''' </summary>
     Sub Halten(ByVal pfeil As Label, Optional ByVal ms As Integer = 0)
         Dim e As New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)
-        Using Nach(If(ms > 0, ms, 60000), Sub() Ereignis(pfeil, "OnMouseUp", e))
+        Using los As Timer = If(ms > 0, Nach(ms, Sub() Ereignis(pfeil, "OnMouseUp", e)), Nothing)
             Ereignis(pfeil, "OnMouseDown", e)
         End Using
     End Sub
