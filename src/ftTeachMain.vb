@@ -321,10 +321,10 @@ Public Class ftTeachMain
         'Initialdatei testen, lesen
         If File.Exists(IniName) Then
             Dim IniSerializer As New XmlSerializer(GetType(ftTeachDaten))
-            Dim reader As New StreamReader(IniName, True)
-            ' The reader detects the encoding from a byte order mark.
-            pd = DirectCast(IniSerializer.Deserialize(reader), ftTeachDaten)
-            reader.Close()
+            Using reader As New StreamReader(IniName, True)
+                ' The reader detects the encoding from a byte order mark.
+                pd = DirectCast(IniSerializer.Deserialize(reader), ftTeachDaten)
+            End Using
         Else
             pd = New ftTeachDaten
         End If
@@ -402,6 +402,8 @@ Public Class ftTeachMain
 
 #Region "Menü Datei"
     Private Sub mnuNeu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNeu.Click
+        'Falls OLD-Daten geändert und auch nicht gespeichert worden sind
+        DirtySpeichern()
         'Vorhanden Listen-Inhalt löschen
         lstScript.Items.Clear()
         ScriptName = " [Neu]"
@@ -434,7 +436,7 @@ Public Class ftTeachMain
                 zeile = reader.ReadLine
             End While
             reader.Close()
-            lstScript.SelectedIndex = 0
+            If lstScript.Items.Count > 0 Then lstScript.SelectedIndex = 0
             'Aktualisieren Form und schalten SpeicherNot aus
             Me.Text = Application.ProductName + " - " + ScriptName.Substring(ScriptName.LastIndexOf("\") + 1)
             IsDirty = False
@@ -599,6 +601,7 @@ Public Class ftTeachMain
         Dim i As Integer = lstScript.SelectedIndex
         lstScript.Items.RemoveAt(i)
         lstScript.Items.Insert(i, MoveToScript)
+        lstScript.SelectedIndex = i
         IsDirty = True
     End Sub
 
@@ -621,10 +624,10 @@ Public Class ftTeachMain
         If lstScript.Items.Count < 1 Then Exit Sub
         Dim i As Integer = lstScript.SelectedIndex
         lstScript.Items.RemoveAt(i)
-        ' After deleting, the line before the removed one is selected. When a single line remains,
-        ' it is selected.
+        ' After deleting, the line before the removed one is selected, or the new first line when
+        ' the first was removed. When a single line remains, it is selected.
         If lstScript.Items.Count > 1 Then
-            lstScript.SelectedIndex = i - 1
+            lstScript.SelectedIndex = Math.Max(i - 1, 0)
         ElseIf lstScript.Items.Count = 1 Then
             lstScript.SelectedIndex = 0
         End If

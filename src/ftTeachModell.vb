@@ -33,10 +33,10 @@ Public Class ftTeachModell
         Modell.Typ = cboTyp.SelectedIndex
         Modell.Text = txtText.Text
         ' The "0000" masks allow at most four digits, so each limit stays within 0 to 9999.
-        Modell.SauleMax = mskSaule.Text
-        Modell.ArmHMax = mskArmH.Text
-        Modell.ArmVMax = mskArmV.Text
-        Modell.GreiferMax = mskGreifer.Text
+        Modell.SauleMax = Val(mskSaule.Text)
+        Modell.ArmHMax = Val(mskArmH.Text)
+        Modell.ArmVMax = Val(mskArmV.Text)
+        Modell.GreiferMax = Val(mskGreifer.Text)
         ' Entry 0 always receives the edits, since it holds the current model; the chosen entry is
         ' overwritten only when chkUpdate is checked.
         pd.RobModelle(0) = Modell

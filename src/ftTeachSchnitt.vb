@@ -56,7 +56,7 @@ Public Class ftTeachSchnitt
         'Anschlusssatz übernehmen
         If Anschluss.PortNr = 0 Then
             'USB Anschluss
-            Anschluss.SerialNr = CInt(mskSerialNr.Text)
+            Anschluss.SerialNr = CInt(Val(mskSerialNr.Text))
         Else
             'COM Anschluss
             Anschluss.PortNr = cboPort.SelectedIndex + 1

@@ -17,6 +17,15 @@ Public Class DialogTests
         Assert.Equal("Magnet Industry Robot mit Magnet 80", felder)
         Assert.Equal("Industry Robot mit Magnet", f.lblTitel.Text)
         Assert.Contains("mit : Magnet", Daten(f))
+
+        Using Antworten(Sub(d)
+                            Dim m As ftTeachModell = d
+                            m.mskSaule.Text = ""
+                            m.cmdOK.PerformClick()
+                        End Sub)
+            f.mnuModell.PerformClick()
+        End Using
+        Assert.Contains("Säule : 0", Daten(f))
         Schliessen(f)
     End Sub
 
@@ -40,6 +49,16 @@ Public Class DialogTests
         Assert.Equal("False True COM1", com)
         Assert.Contains("SeriellIF", Daten(f))
         Assert.Contains("COM3", Daten(f))
+
+        Using Antworten(Sub(d)
+                            Dim s As ftTeachSchnitt = d
+                            s.cboTyp.SelectedIndex = 1
+                            s.mskSerialNr.Text = ""
+                            s.cmdOK.PerformClick()
+                        End Sub)
+            f.mnuInterface.PerformClick()
+        End Using
+        Assert.Contains("SerialNr : 0", Daten(f))
         Schliessen(f)
     End Sub
 

@@ -94,6 +94,7 @@ Public Class ftTeachMainTests
         Dim z0 As String = "   000   000   000   000"
         f.cmdPosSpeichern.PerformClick()
         Assert.Equal({z}, Zeilen(f))
+        Assert.Equal(0, f.lstScript.SelectedIndex)
         f.cmdPosAnfugen.PerformClick()
         Assert.Equal({z, z}, Zeilen(f))
         Assert.Equal(1, f.lstScript.SelectedIndex)
@@ -104,6 +105,12 @@ Public Class ftTeachMainTests
         f.cmdPosLoschen.PerformClick()
         Assert.Equal({z, z}, Zeilen(f))
         Assert.Equal(0, f.lstScript.SelectedIndex)
+        f.cmdPosAnfugen.PerformClick()
+        f.lstScript.SelectedIndex = 0
+        f.cmdPosLoschen.PerformClick()
+        Assert.Equal(0, f.lstScript.SelectedIndex)
+        f.cmdPosSpeichern.PerformClick()
+        Assert.Equal({z0, z0}, Zeilen(f))
         Schliessen(f)
     End Sub
 
@@ -185,6 +192,10 @@ Public Class ftTeachMainTests
         Oeffnen(f, "b.RB5")
         Assert.Equal(inhalt, Zeilen(f))
         Assert.EndsWith("b.RB5", f.Text)
+        IO.File.WriteAllLines(Datei("leer.RB5"), {})
+        Oeffnen(f, "leer.RB5")
+        Assert.Empty(Zeilen(f))
+        Assert.EndsWith("leer.RB5", f.Text)
         Schliessen(f)
     End Sub
 
@@ -217,8 +228,14 @@ Public Class ftTeachMainTests
         Assert.EndsWith("f.RB5", f.Text)
 
         f.cmdPosAnfugen.PerformClick()
-        Mit(AddressOf f.Close, Ja)
+        Mit(AddressOf f.mnuNeu.PerformClick, Ja)
         Assert.Equal(2, IO.File.ReadAllLines(Datei("f.RB5")).Length)
+        Assert.EndsWith(" [Neu]", f.Text)
+
+        Oeffnen(f, "f.RB5")
+        f.cmdPosAnfugen.PerformClick()
+        Mit(AddressOf f.Close, Ja)
+        Assert.Equal(3, IO.File.ReadAllLines(Datei("f.RB5")).Length)
     End Sub
 
     <Fact>
