@@ -493,10 +493,10 @@ Public Class ftTeachMain
                     'SauleRechts 
                     ft.MoveTo(ft.MotCntl(0).maxPos, ft.MotCntl(1).actPos, ft.MotCntl(2).actPos)
                 Case 3
-                    'ArmHVor
+                    'ArmHRuck
                     ft.MoveTo(ft.MotCntl(0).actPos, 0, ft.MotCntl(2).actPos)
                 Case 4
-                    'ArmHRuck
+                    'ArmHVor
                     ft.MoveTo(ft.MotCntl(0).actPos, ft.MotCntl(1).maxPos, ft.MotCntl(2).actPos)
                 Case 5
                     'ArmVOben
